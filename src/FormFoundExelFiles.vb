@@ -1,7 +1,3 @@
-Imports BSS = Base.clsMain.BaseSystem
-
-Imports BIF = Base.clsIO.FPath
-
 Public Class FormFoundExelFiles
 
     Private m_cExcel As New Base.clsExcel

@@ -1,7 +1,3 @@
-Imports BSS = Base.clsMain.BaseSystem
-
-Imports BIF = Base.clsIO.FPath
-
 Public Class frmError
 
     Private m_sMessage As String
