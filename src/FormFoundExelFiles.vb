@@ -26,13 +26,7 @@ Public Class FormFoundExelFiles
 
             rgo_Wbs = m_cExcel.GetAllWorkbooks
 
-            Dim lLBound As Integer
-            Dim lUBound As Integer
-            lLBound = LBound(rgo_Wbs)
-            lUBound = UBound(rgo_Wbs)
-
-
-            For lIndexWb = lLBound To lUBound
+            For lIndexWb = LBound(rgo_Wbs) To UBound(rgo_Wbs)
                 ' Only the exact name PERSONAL.XLS, in any letter case, is left out.
                 If UCase(rgo_Wbs(lIndexWb).Name) <> "PERSONAL.XLS" Then
                     ListBox1.Items.Add(
